@@ -6,8 +6,10 @@ Public Class Site
     Implements IDisposable
 
     Public Const PagePath As String = "/admin/powershellscripts/resets/add.aspx"
-    Public Const ConnectionString As String = "Host=127.0.0.1;Port=5432;Database=administration_tests;Username=postgres;Password=postgres"
     Private Shared ReadOnly Root As String = Path.GetFullPath(Path.Combine(AppContext.BaseDirectory, "..", "..", "..", ".."))
+    ''' <summary>The site's web.config, pointed at the tests' own database.</summary>
+    Private Shared ReadOnly SiteConfig As String = File.ReadAllText(Path.Combine(Root, "src", "web.config")).Replace("Database=administration;", "Database=administration_tests;")
+    Public Shared ReadOnly ConnectionString As String = Regex.Match(SiteConfig, "connectionString=""([^""]*)""").Groups(1).Value
 
     Public ReadOnly Client As New HttpClient(New HttpClientHandler With {.AllowAutoRedirect = False})
     Private ReadOnly folder As String = Directory.CreateTempSubdirectory().FullName
@@ -15,7 +17,7 @@ Public Class Site
 
     ''' <param name="settings">appSettings keys and the values they take here, in pairs.</param>
     Public Sub New(ParamArray settings() As String)
-        Dim config As String = File.ReadAllText(Path.Combine(Root, "src", "web.config")).Replace("Database=administration;", "Database=administration_tests;")
+        Dim config As String = SiteConfig
         For i As Integer = 0 To settings.Length - 1 Step 2
             config = Regex.Replace(config, "key=""" & settings(i) & """ value=""[^""]*""", "key=""" & settings(i) & """ value=""" & settings(i + 1) & """")
         Next
