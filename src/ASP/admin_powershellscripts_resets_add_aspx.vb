@@ -47,8 +47,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control2() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & vbCrLf & "<!DOCTYPE html>" & vbCrLf & vbCrLf & "<html xmlns=""http://www.w3.org/1999/xhtml"">" & vbCrLf)
-            Return literal
+            Return New LiteralControl(vbCrLf & vbCrLf & "<!DOCTYPE html>" & vbCrLf & vbCrLf & "<html xmlns=""http://www.w3.org/1999/xhtml"">" & vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -64,15 +63,13 @@ Namespace ASP
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control4() As LiteralControl
             ' jQuery is loaded before the shared library, which may depend on it.
-            Dim literal As New LiteralControl(vbCrLf & "<script type=""text/javascript"" src=""/App_JScript/jquery-1.12.4.min.js""></script>" & vbCrLf & "<script type=""text/javascript"" src=""/App_JScript/cs_library-8680.min.js""></script>" & vbCrLf & "    <script>" & vbCrLf & vbCrLf & "    </script>" & vbCrLf & "    ")
-            Return literal
+            Return New LiteralControl(vbCrLf & "<script type=""text/javascript"" src=""/App_JScript/jquery-1.12.4.min.js""></script>" & vbCrLf & "<script type=""text/javascript"" src=""/App_JScript/cs_library-8680.min.js""></script>" & vbCrLf & "    <script>" & vbCrLf & vbCrLf & "    </script>" & vbCrLf & "    ")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control5() As HtmlControls.HtmlTitle
             ' Left empty here. It only gets text if something sets Page.Title.
-            Dim title As New HtmlControls.HtmlTitle()
-            Return title
+            Return New HtmlControls.HtmlTitle()
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -110,14 +107,12 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control6() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "<body>" & vbCrLf & "    ")
-            Return literal
+            Return New LiteralControl(vbCrLf & "<body>" & vbCrLf & "    ")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control7() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "        ")
-            Return literal
+            Return New LiteralControl(vbCrLf & "        ")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -133,8 +128,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control8() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "        ")
-            Return literal
+            Return New LiteralControl(vbCrLf & "        ")
         End Function
 
         ''' <summary>
@@ -190,14 +184,12 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control13() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "        <div id=""outerPageContainer"" class=""outerPageContainer"">" & vbCrLf & "            ")
-            Return literal
+            Return New LiteralControl(vbCrLf & "        <div id=""outerPageContainer"" class=""outerPageContainer"">" & vbCrLf & "            ")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control14() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "                <div id=""innerPageContainer"" class=""innerPageContainer"" style=""overflow: visible;"">" & vbCrLf & "                    <div id=""paddingContainer"" class=""paddingContainer"">" & vbCrLf & "                        <div class=""title"">" & vbCrLf & "                            ")
-            Return literal
+            Return New LiteralControl(vbCrLf & "                <div id=""innerPageContainer"" class=""innerPageContainer"" style=""overflow: visible;"">" & vbCrLf & "                    <div id=""paddingContainer"" class=""paddingContainer"">" & vbCrLf & "                        <div class=""title"">" & vbCrLf & "                            ")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -213,8 +205,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control15() As LiteralControl
-            Dim literal As New LiteralControl("&nbsp;Add Password Reset Script</div>" & vbCrLf & "                        <div class=""line"" style=""width: 260px;""></div>" & vbCrLf & "                        <br />" & vbCrLf & "                            Please specify the script's settings below, then click on the 'Save' button." & vbCrLf & "                            <br /><br />" & vbCrLf & "                        <strong>Note:</strong> The actual editing of the script can be done on the previous page once you save this record, by clicking on the 'Script Name' hyperlink you see within the grid view." & vbCrLf & "                        <br /><br />" & vbCrLf & "                            ")
-            Return literal
+            Return New LiteralControl("&nbsp;Add Password Reset Script</div>" & vbCrLf & "                        <div class=""line"" style=""width: 260px;""></div>" & vbCrLf & "                        <br />" & vbCrLf & "                            Please specify the script's settings below, then click on the 'Save' button." & vbCrLf & "                            <br /><br />" & vbCrLf & "                        <strong>Note:</strong> The actual editing of the script can be done on the previous page once you save this record, by clicking on the 'Script Name' hyperlink you see within the grid view." & vbCrLf & "                        <br /><br />" & vbCrLf & "                            ")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -253,20 +244,17 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control18() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & vbCrLf & "                            ")
-            Return literal
+            Return New LiteralControl(vbCrLf & vbCrLf & "                            ")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control19() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & vbCrLf & "                                ")
-            Return literal
+            Return New LiteralControl(vbCrLf & vbCrLf & "                                ")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control20() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "                                    <div style=""padding: 15px;"">" & vbCrLf & "                                        Please specify the settings as appropriate below." & vbCrLf & "                                        <br /><br />" & vbCrLf & vbCrLf & "                                       <table cellpadding=""0"" cellspacing=""0"" style=""height: 100%;"">" & vbCrLf & "                                        <tr>" & vbCrLf & "                                            <td>" & vbCrLf & "                                                <table>" & vbCrLf & "                                                    <tr>" & vbCrLf & "                                                        <td>" & vbCrLf & "                                                            <table cellpadding=""0"" cellspacing=""0"" style=""height: 100%;"">" & vbCrLf & "                                                                <tr>" & vbCrLf & "                                                                    <td style=""height: 35px; width: 200px;"">" & vbCrLf & "                                                                        ")
-            Return literal
+            Return New LiteralControl(vbCrLf & "                                    <div style=""padding: 15px;"">" & vbCrLf & "                                        Please specify the settings as appropriate below." & vbCrLf & "                                        <br /><br />" & vbCrLf & vbCrLf & "                                       <table cellpadding=""0"" cellspacing=""0"" style=""height: 100%;"">" & vbCrLf & "                                        <tr>" & vbCrLf & "                                            <td>" & vbCrLf & "                                                <table>" & vbCrLf & "                                                    <tr>" & vbCrLf & "                                                        <td>" & vbCrLf & "                                                            <table cellpadding=""0"" cellspacing=""0"" style=""height: 100%;"">" & vbCrLf & "                                                                <tr>" & vbCrLf & "                                                                    <td style=""height: 35px; width: 200px;"">" & vbCrLf & "                                                                        ")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -281,8 +269,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control21() As LiteralControl
-            Dim literal As New LiteralControl("<span class=""requiredField"">*</span>" & vbCrLf & "                                                                    </td>" & vbCrLf & "                                                                    <td style=""height: 35px;"">" & vbCrLf & "                                                                        ")
-            Return literal
+            Return New LiteralControl("<span class=""requiredField"">*</span>" & vbCrLf & "                                                                    </td>" & vbCrLf & "                                                                    <td style=""height: 35px;"">" & vbCrLf & "                                                                        ")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -300,8 +287,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control22() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "                                                                    </td>" & vbCrLf & "                                                                </tr>" & vbCrLf & "                                                                <tr>" & vbCrLf & "                                                                    <td style=""height: 35px; width: 200px;"">" & vbCrLf & "                                                                        ")
-            Return literal
+            Return New LiteralControl(vbCrLf & "                                                                    </td>" & vbCrLf & "                                                                </tr>" & vbCrLf & "                                                                <tr>" & vbCrLf & "                                                                    <td style=""height: 35px; width: 200px;"">" & vbCrLf & "                                                                        ")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -316,8 +302,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control23() As LiteralControl
-            Dim literal As New LiteralControl("<span class=""requiredField"">*</span>" & vbCrLf & "                                                                    </td>" & vbCrLf & "                                                                    <td style=""height: 35px;"">" & vbCrLf & "                                                                        ")
-            Return literal
+            Return New LiteralControl("<span class=""requiredField"">*</span>" & vbCrLf & "                                                                    </td>" & vbCrLf & "                                                                    <td style=""height: 35px;"">" & vbCrLf & "                                                                        ")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -334,8 +319,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control24() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "                                                                    </td>" & vbCrLf & "                                                                </tr>" & vbCrLf & "                                                                <tr>" & vbCrLf & "                                                                    <td style=""width: 200px; vertical-align: top;"">" & vbCrLf & "                                                                        ")
-            Return literal
+            Return New LiteralControl(vbCrLf & "                                                                    </td>" & vbCrLf & "                                                                </tr>" & vbCrLf & "                                                                <tr>" & vbCrLf & "                                                                    <td style=""width: 200px; vertical-align: top;"">" & vbCrLf & "                                                                        ")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -350,8 +334,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control25() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "                                                                    </td>" & vbCrLf & "                                                                    <td style=""vertical-align: top;"">" & vbCrLf & "                                                                        ")
-            Return literal
+            Return New LiteralControl(vbCrLf & "                                                                    </td>" & vbCrLf & "                                                                    <td style=""vertical-align: top;"">" & vbCrLf & "                                                                        ")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -384,8 +367,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control26() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "                                                                    </td>" & vbCrLf & "                                                                </tr> " & vbCrLf & "                                                            </table>" & vbCrLf & "                                                        </td>" & vbCrLf & "                                                    </tr>" & vbCrLf & "                                                </table>" & vbCrLf & "                                            </td>" & vbCrLf & "                                        </tr>" & vbCrLf & "                                    </table>                          " & vbCrLf & "                                </div>" & vbCrLf & "                                ")
-            Return literal
+            Return New LiteralControl(vbCrLf & "                                                                    </td>" & vbCrLf & "                                                                </tr> " & vbCrLf & "                                                            </table>" & vbCrLf & "                                                        </td>" & vbCrLf & "                                                    </tr>" & vbCrLf & "                                                </table>" & vbCrLf & "                                            </td>" & vbCrLf & "                                        </tr>" & vbCrLf & "                                    </table>                          " & vbCrLf & "                                </div>" & vbCrLf & "                                ")
         End Function
 
         ''' <summary>
@@ -442,8 +424,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control27() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & vbCrLf & "                            ")
-            Return literal
+            Return New LiteralControl(vbCrLf & vbCrLf & "                            ")
         End Function
 
         ''' <summary>
@@ -475,8 +456,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control28() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & " " & vbCrLf & "                                                       " & vbCrLf & "                            <div id=""buttonTable"" style=""width: 755px; text-align: right; padding-top: 10px;"">" & vbCrLf & "                                 ")
-            Return literal
+            Return New LiteralControl(vbCrLf & " " & vbCrLf & "                                                       " & vbCrLf & "                            <div id=""buttonTable"" style=""width: 755px; text-align: right; padding-top: 10px;"">" & vbCrLf & "                                 ")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -492,8 +472,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control29() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "                ")
-            Return literal
+            Return New LiteralControl(vbCrLf & "                ")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -512,8 +491,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control30() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "                            </div>" & vbCrLf & "                        </div>" & vbCrLf & "                </div>" & vbCrLf & "            ")
-            Return literal
+            Return New LiteralControl(vbCrLf & "                            </div>" & vbCrLf & "                        </div>" & vbCrLf & "                </div>" & vbCrLf & "            ")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -567,8 +545,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control31() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & vbCrLf & "        ")
-            Return literal
+            Return New LiteralControl(vbCrLf & vbCrLf & "        ")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -589,8 +566,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control32() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "        ")
-            Return literal
+            Return New LiteralControl(vbCrLf & "        ")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -608,8 +584,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control33() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "        ")
-            Return literal
+            Return New LiteralControl(vbCrLf & "        ")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -628,8 +603,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control34() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "            " & vbCrLf & "        </div>" & vbCrLf & "       " & vbCrLf & "    ")
-            Return literal
+            Return New LiteralControl(vbCrLf & "            " & vbCrLf & "        </div>" & vbCrLf & "       " & vbCrLf & "    ")
         End Function
 
         ''' <summary>
@@ -686,8 +660,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control35() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "</body>" & vbCrLf & "</html>" & vbCrLf & vbCrLf & vbCrLf & vbCrLf)
-            Return literal
+            Return New LiteralControl(vbCrLf & "</body>" & vbCrLf & "</html>" & vbCrLf & vbCrLf & vbCrLf & vbCrLf)
         End Function
 
         ''' <summary>
